@@ -200,6 +200,7 @@ Public Class Form1
     End Sub
 
     Private Sub デバッグ_データ保存_Click(sender As Object, e As EventArgs) Handles デバッグ_データ保存.Click
+        ファイル保存(ReadData, ROM_TITLE, "BINファイル|*.bin")
     End Sub
 
     Private Sub デバッグ_フラッシュデバイス読込_Click(sender As Object, e As EventArgs) Handles デバッグ_フラッシュデバイス読込.Click

@@ -53,7 +53,7 @@ Partial Class 保存設定
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(410, 24)
         Me.Label1.TabIndex = 1
-        Me.Label1.Text = "※SRAM/FRAMの読書は電源/ダイオードスイッチを「①ダイオードOFF」にしてください。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "　読書完了後は「③ダイオードON」にしてください。"
+        Me.Label1.Text = "※SRAM/FRAMの読書は電源/ダイオードスイッチを「③ダイオードOFF」にしてください。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "　読書完了後は「①ダイオードON」にしてください。"
         '
         'RadioButton_MSG_OFF
         '

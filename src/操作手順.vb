@@ -1,0 +1,3 @@
+Public Class 操作手順
+
+End Class
