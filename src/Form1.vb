@@ -305,7 +305,7 @@ Public Class Form1
                 DB_ROM_SIZE_MBIT = db_ROM_SIZE
                 DB_RAM_SIZE_KBIT = db_RAM_SIZE_K
                 DB_RAM_TYPE = db_RAM_SIZE_type
-                DB_ROM_CRC = db_ROM_CRC
+                Me.DB_ROM_CRC = db_ROM_CRC
 
                 If DB_RAM_TYPE = "EEPROM" Then
                     Label3.Text = "PJ RAM SIZE :"
