@@ -43,6 +43,7 @@ Module Module1
 
     '１６バイト１行 : アドレス １６進 文字
     Public Sub ダンプ表示2(ByVal ADDR As Integer, ByVal SIZE As Integer)
+        Form1.ListView1.BeginUpdate()
         For 行 = ADDR To ADDR + SIZE - 1 Step 16
             Dim 行HEX As String = ""
             Dim 文字 As String = ""
@@ -52,6 +53,7 @@ Module Module1
             Next
             LIST_MSG(Hex(行).PadLeft(6, "0"c) & " : " & 行HEX.PadRight(48) & ": " & 文字)
         Next
+        Form1.ListView1.EndUpdate()
     End Sub
 #End Region
 
