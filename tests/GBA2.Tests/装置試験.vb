@@ -50,10 +50,8 @@ Public Class 装置試験
     End Sub
 
     <Fact>
-    Sub ロゴが合わないとカートリッジ認識エラー()
-        Dim ROM As Byte() = ROMイメージ("SAMPLE SRAM")
-        ROM(&H50) = 0
-        Dim F As Form1 = 接続(ROM)
+    Sub カートリッジが無いとロゴが合わず認識エラー()
+        Dim F As Form1 = 接続(Nothing)
         F.Button_GBA_ROM情報取得.PerformClick()
         Assert.Contains("カートリッジ認識エラー", ログ(F))
         Assert.True(F.Button_GBA_ROM情報取得.Enabled)
@@ -96,7 +94,7 @@ Public Class 装置試験
     End Sub
 
     <Fact>
-    Sub デバッグ窓のROM読込はダンプを表示する()
+    Sub デバッグ窓のROM読込はダンプを表示しデータ保存する()
         Dim ROM As Byte() = ROMイメージ("SAMPLE SRAM")
         Dim F As Form1 = 接続(ROM)
         Dim 窓 As ROM読込 = GBA吸い出し2_カメレオン.My.MyProject.Forms.ROM読込
@@ -109,5 +107,11 @@ Public Class 装置試験
         Assert.Equal(ROM.Skip(&HA0).Take(&H20), ReadData)
         Assert.Equal("000000 : 53 41 4D 50 4C 45 20 53 52 41 4D 00 ", ログ(F)(ログ(F).Count - 4).Substring(0, 45))
         Assert.Equal("ROM読込完了", ログ(F)(ログ(F).Count - 2))
+        'データ保存は最後に読んだデータ
+        Dim 保存先 As String = Path.Combine(一時フォルダ(), "data.bin")
+        Using New ダイアログ応答(保存先)
+            F.デバッグ_データ保存.PerformClick()
+        End Using
+        Assert.Equal(ROM.Skip(&HA0).Take(&H20), File.ReadAllBytes(保存先))
     End Sub
 End Class
