@@ -502,7 +502,7 @@ Public Class Form1
             ' database entry exists and its CRC differs.
             Dim ANSWER = 6 'はい
             If ROM_INFO = True AndAlso ROM_CRC_OK = False Then
-                ANSWER = MsgBox("データベースCRC32と不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbCritical + vbQuestion, "CRC32不一致")
+                ANSWER = MsgBox("データベースCRC32と不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbCritical, "CRC32不一致")
             End If
             If ANSWER = vbYes Then
                 Dim Dファイル名 As String = ""
@@ -656,7 +656,7 @@ Public Class Form1
         If CheckBox_RAM_保存.Checked = True Then
             Dim ANSWER = 6 'はい
             If 判定 Then
-                ANSWER = MsgBox("CRC32不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbCritical + vbQuestion, "CRC32不一致")
+                ANSWER = MsgBox("CRC32不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbCritical, "CRC32不一致")
             End If
             If ANSWER = vbYes Then
                 Dim Dファイル名 As String = ""
