@@ -64,14 +64,14 @@ Partial Class Form1
         Me.オプションToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.オプション_設定 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
-        Me.デバッグToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.デバッグToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.デバッグ_ROM読込RAM読込 = New System.Windows.Forms.ToolStripMenuItem()
         Me.デバッグ_データ保存 = New System.Windows.Forms.ToolStripMenuItem()
         Me.デバッグ_フラッシュデバイス読込 = New System.Windows.Forms.ToolStripMenuItem()
         Me.デバッグ_フラッシュイレース = New System.Windows.Forms.ToolStripMenuItem()
         Me.操作手順ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.PIC32接続_Menu = New System.Windows.Forms.ToolStripMenuItem()
-        Me.PI32切断_Menu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.カメレオン接続_Menu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.カメレオン切断_Menu = New System.Windows.Forms.ToolStripMenuItem()
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -518,7 +518,7 @@ Partial Class Form1
         'MenuStrip1
         '
         Me.MenuStrip1.Font = New System.Drawing.Font("Yu Gothic UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.オプションToolStripMenuItem, Me.操作手順ToolStripMenuItem, Me.PIC32接続_Menu, Me.PI32切断_Menu})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.オプションToolStripMenuItem, Me.操作手順ToolStripMenuItem, Me.カメレオン接続_Menu, Me.カメレオン切断_Menu})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(514, 24)
@@ -527,7 +527,7 @@ Partial Class Form1
         '
         'オプションToolStripMenuItem
         '
-        Me.オプションToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.オプション_設定, Me.ToolStripSeparator3, Me.デバッグToolStripMenuItem1})
+        Me.オプションToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.オプション_設定, Me.ToolStripSeparator3, Me.デバッグToolStripMenuItem})
         Me.オプションToolStripMenuItem.Enabled = False
         Me.オプションToolStripMenuItem.Name = "オプションToolStripMenuItem"
         Me.オプションToolStripMenuItem.Size = New System.Drawing.Size(63, 20)
@@ -544,13 +544,13 @@ Partial Class Form1
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
         Me.ToolStripSeparator3.Size = New System.Drawing.Size(107, 6)
         '
-        'デバッグToolStripMenuItem1
+        'デバッグToolStripMenuItem
         '
-        Me.デバッグToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.デバッグ_ROM読込RAM読込, Me.デバッグ_データ保存, Me.デバッグ_フラッシュデバイス読込, Me.デバッグ_フラッシュイレース})
-        Me.デバッグToolStripMenuItem1.Enabled = False
-        Me.デバッグToolStripMenuItem1.Name = "デバッグToolStripMenuItem1"
-        Me.デバッグToolStripMenuItem1.Size = New System.Drawing.Size(110, 22)
-        Me.デバッグToolStripMenuItem1.Text = "デバッグ"
+        Me.デバッグToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.デバッグ_ROM読込RAM読込, Me.デバッグ_データ保存, Me.デバッグ_フラッシュデバイス読込, Me.デバッグ_フラッシュイレース})
+        Me.デバッグToolStripMenuItem.Enabled = False
+        Me.デバッグToolStripMenuItem.Name = "デバッグToolStripMenuItem"
+        Me.デバッグToolStripMenuItem.Size = New System.Drawing.Size(110, 22)
+        Me.デバッグToolStripMenuItem.Text = "デバッグ"
         '
         'デバッグ_ROM読込RAM読込
         '
@@ -582,20 +582,20 @@ Partial Class Form1
         Me.操作手順ToolStripMenuItem.Size = New System.Drawing.Size(67, 20)
         Me.操作手順ToolStripMenuItem.Text = "操作手順"
         '
-        'PIC32接続_Menu
+        'カメレオン接続_Menu
         '
-        Me.PIC32接続_Menu.Font = New System.Drawing.Font("Yu Gothic UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.PIC32接続_Menu.Name = "PIC32接続_Menu"
-        Me.PIC32接続_Menu.Size = New System.Drawing.Size(108, 20)
-        Me.PIC32接続_Menu.Text = "カメレオンUSB接続"
+        Me.カメレオン接続_Menu.Font = New System.Drawing.Font("Yu Gothic UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.カメレオン接続_Menu.Name = "カメレオン接続_Menu"
+        Me.カメレオン接続_Menu.Size = New System.Drawing.Size(108, 20)
+        Me.カメレオン接続_Menu.Text = "カメレオンUSB接続"
         '
-        'PI32切断_Menu
+        'カメレオン切断_Menu
         '
-        Me.PI32切断_Menu.Enabled = False
-        Me.PI32切断_Menu.Font = New System.Drawing.Font("Yu Gothic UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.PI32切断_Menu.Name = "PI32切断_Menu"
-        Me.PI32切断_Menu.Size = New System.Drawing.Size(108, 20)
-        Me.PI32切断_Menu.Text = "カメレオンUSB切断"
+        Me.カメレオン切断_Menu.Enabled = False
+        Me.カメレオン切断_Menu.Font = New System.Drawing.Font("Yu Gothic UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.カメレオン切断_Menu.Name = "カメレオン切断_Menu"
+        Me.カメレオン切断_Menu.Size = New System.Drawing.Size(108, 20)
+        Me.カメレオン切断_Menu.Text = "カメレオンUSB切断"
         '
         'ListView1
         '
@@ -703,8 +703,8 @@ Partial Class Form1
     Friend WithEvents Label_ROM_TITLE As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents PIC32接続_Menu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PI32切断_Menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents カメレオン接続_Menu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents カメレオン切断_Menu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
@@ -713,7 +713,7 @@ Partial Class Form1
     Friend WithEvents オプションToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents オプション_設定 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents デバッグToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents デバッグToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents デバッグ_ROM読込RAM読込 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents デバッグ_データ保存 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents デバッグ_フラッシュデバイス読込 As System.Windows.Forms.ToolStripMenuItem

@@ -108,7 +108,7 @@ Public Class Form1
 #End Region
 
 #Region "カメレオンＵＳＢ接続"
-    Private Sub カメレオン接続_Click(sender As Object, e As EventArgs) Handles PIC32接続_Menu.Click
+    Private Sub カメレオン接続_Click(sender As Object, e As EventArgs) Handles カメレオン接続_Menu.Click
         Dim TEMP2(16) As Byte
         ' Each digit of minutes and seconds becomes one byte. For example, 12:34:56 gives "3456",
         ' which becomes 3, 4, 5, 6, then 0. Bytes 5 to 16 stay zero.
@@ -130,8 +130,8 @@ Public Class Form1
         If DLL_USB_INIT(CUSB_HANDLE, fw_bin, TEMP2) = 0 Then
             オープンＳＷ = 1
             オプションToolStripMenuItem.Enabled = True
-            PIC32接続_Menu.Enabled = False
-            PI32切断_Menu.Enabled = True
+            カメレオン接続_Menu.Enabled = False
+            カメレオン切断_Menu.Enabled = True
             GroupBox_GBA.Enabled = True
             最終行削除()
             LIST_MSG("カメレオンＵＳＢ吸い出し機を使用出来ます。") : LIST_MSG("")
@@ -149,7 +149,7 @@ Public Class Form1
 #End Region
 
 #Region "カメレオンＵＳＢ切断"
-    Private Sub カメレオン切断_Click(sender As Object, e As EventArgs) Handles PI32切断_Menu.Click
+    Private Sub カメレオン切断_Click(sender As Object, e As EventArgs) Handles カメレオン切断_Menu.Click
         '--------------------------------------------
         'ＵＳＢ切断
         '--------------------------------------------
@@ -163,8 +163,8 @@ Public Class Form1
         If DLL_USB_CLOSE(CUSB_HANDLE) = 0 Then
             オープンＳＷ = 0
             オプションToolStripMenuItem.Enabled = False
-            PIC32接続_Menu.Enabled = True
-            PI32切断_Menu.Enabled = False
+            カメレオン接続_Menu.Enabled = True
+            カメレオン切断_Menu.Enabled = False
             GroupBox_GBA.Enabled = False
             LIST_MSG("カメレオンＵＳＢ吸い出し機を終了しました。") : LIST_MSG("")
             LIST_MSG("■スイッチ設定 [終了]")
@@ -182,7 +182,7 @@ Public Class Form1
 #End Region
 
 #Region "ログクリア"
-    Private Sub ログクリアToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles ログクリアToolStripMenuItem.Click
+    Private Sub ログクリアToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ログクリアToolStripMenuItem.Click
         ListView1.Items.Clear()
     End Sub
 #End Region

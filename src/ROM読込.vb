@@ -48,7 +48,7 @@ Public Class ROM読込
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button_RAM書込.Click
+    Private Sub Button_RAM書込_Click(sender As Object, e As EventArgs) Handles Button_RAM書込.Click
 
 
         Dim ADDR As Integer
@@ -105,7 +105,7 @@ Public Class ROM読込
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button_BANK_Click(sender As Object, e As EventArgs) Handles Button_BANK.Click
         Dim BANK As Integer
         BANK = CInt("&H" + TextBox_BANK_NO.Text)
         GBA_FLASH_BANK(BANK)

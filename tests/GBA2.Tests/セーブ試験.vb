@@ -125,7 +125,7 @@ Public Class セーブ試験
         Dim 窓 As ROM読込 = GBA吸い出し2_カメレオン.My.MyProject.Forms.ROM読込
         窓.Show()
         窓.TextBox_BANK_NO.Text = "1"
-        窓.Button2.PerformClick()
+        窓.Button_BANK.PerformClick()
         窓.Button_FLASH読込.PerformClick()
         Assert.Equal(SAV.Skip(&H10000).Take(&H100), ReadData)
         Assert.Equal(CRC計算(ReadData, 0, &HFF), 窓.Label_FL_CRC.Text)

@@ -52,7 +52,7 @@ Module 試験
     Function 接続(ByVal ROM As Byte(), Optional ByVal SAV As Byte() = Nothing) As Form1
         カートリッジ(ROM, SAV)
         Dim F As Form1 = 起動()
-        F.PIC32接続_Menu.PerformClick()
+        F.カメレオン接続_Menu.PerformClick()
         Return F
     End Function
 
