@@ -99,11 +99,10 @@ Public Class Form1
         '--------------------------------------------
         'カメレオンＵＳＢ用ファームウエア読込
         '--------------------------------------------
-        Dim TEMP As Byte() = My.Resources.GPFWF_GBA.Clone() 'byte配列
+        fw_bin = My.Resources.GPFWF_GBA 'byte配列
         ' Forces the firmware image to 4097 bytes (indices 0 to 4096). A shorter resource is
         ' zero-padded, and a longer one loses its tail.
-        ReDim Preserve TEMP(4096)
-        fw_bin = TEMP.Clone()
+        ReDim Preserve fw_bin(4096)
     End Sub
 #End Region
 
@@ -204,10 +203,7 @@ Public Class Form1
     End Sub
 
     Private Sub デバッグ_フラッシュデバイス読込_Click(sender As Object, e As EventArgs) Handles デバッグ_フラッシュデバイス読込.Click
-        Dim フラッシュメモリ As String()
-        ReDim フラッシュメモリ(2)
-
-        フラッシュメモリ = GBA_FLASH_DEVICE()
+        Dim フラッシュメモリ As String() = GBA_FLASH_DEVICE()
 
         ' Indices 0 to 2 are read, so GBA_FLASH_DEVICE must return at least three elements.
         LIST_MSG("メーカーID : " & フラッシュメモリ(0))
@@ -218,9 +214,7 @@ Public Class Form1
     End Sub
 
     Private Sub デバッグ_フラッシュイレース_Click(sender As Object, e As EventArgs) Handles デバッグ_フラッシュイレース.Click
-        Dim TEMP1 As Integer
-        TEMP1 = 255
-        Call カメレオン入出力ポート設定(TEMP1)
+        Call カメレオン入出力ポート設定(&HFF)
         カメレオン制御ポート設定(14)
         ' The six commands are sent in this fixed order. The handler then blocks the UI thread for
         ' 1000 ms before reporting completion.
@@ -250,8 +244,8 @@ Public Class Form1
         End If
 
         ROM_TITLE = GBA_TITLE(ReadData, &HA0, 12)
-        Dim 版ＣＲＣ As Integer = ReadData(&HBC) '凄い規則性
-        GBA_データベース(ROM_TITLE, 版ＣＲＣ)
+        Dim VER As Integer = ReadData(&HBC) '凄い規則性
+        GBA_データベース(ROM_TITLE, VER)
         Button_GBA_ROM情報取得.Enabled = False
         Button_GBA_カートリッジ交換.Enabled = True
         GroupBox_GBA_ROM吸い出し.Enabled = True
@@ -473,11 +467,11 @@ Public Class Form1
         If ROM_INFO = True Then LIST_MSG("ROM：" & ROM_TITLE)
         ' Dividing by 131072 bytes per Mbit gives 4194304 / 131072 = 32. Hex prints the byte
         ' count, for example 400000.
-        LIST_MSG("ROM：" & ROM_SIZE / (1024 * 1024 / 8) & "Mbit ($" & Hex(CInt(ROM_SIZE)) & ")")
+        LIST_MSG("ROM：" & ROM_SIZE / (1024 * 1024 / 8) & "Mbit ($" & Hex(ROM_SIZE) & ")")
         LIST_MSG("ROM：吸い出し中")
         Application.DoEvents()
 
-        Call GBA_ROM_READ8000(0, (ROM_SIZE))
+        Call GBA_ROM_READ8000(0, ROM_SIZE)
 
         Dim TEMP_CRC As String = CRC計算(ReadData, 0, ReadData.Length - 1)
         Label_ROM_R_CRC.Text = TEMP_CRC
@@ -498,9 +492,8 @@ Public Class Form1
         LIST_MSG("ROM：吸い出し完了") : LIST_COLOR(Drawing.Color.Blue) : LIST_MSG("")
 
         If CheckBox_ROM_保存.Checked = True Then
-            ' 6 is the value of vbYes. Saving therefore proceeds without a prompt unless a
-            ' database entry exists and its CRC differs.
-            Dim ANSWER = 6 'はい
+            ' Saving proceeds without a prompt unless a database entry exists and its CRC differs.
+            Dim ANSWER = vbYes 'はい
             If ROM_INFO = True AndAlso ROM_CRC_OK = False Then
                 ANSWER = MsgBox("データベースCRC32と不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbCritical, "CRC32不一致")
             End If
@@ -575,15 +568,11 @@ Public Class Form1
             DUMP_TEXT = "SRAM/FRAM 256Kbit ($8000)"
         ElseIf ComboBox_RAM_SIZE_TYPE.SelectedIndex = 4 Then
             DUMP_SIZE = &H10000 '吸出しサイズ
-            Dim フラッシュメモリ As String()
-            ReDim フラッシュメモリ(2)
-            フラッシュメモリ = GBA_FLASH_DEVICE()
+            Dim フラッシュメモリ As String() = GBA_FLASH_DEVICE()
             DUMP_TEXT = "FLASH " & フラッシュメモリ(2) & " 512Kbit ($10000)"
         ElseIf ComboBox_RAM_SIZE_TYPE.SelectedIndex = 5 Then
             DUMP_SIZE = &H20000 '吸出しサイズ
-            Dim フラッシュメモリ As String()
-            ReDim フラッシュメモリ(2)
-            フラッシュメモリ = GBA_FLASH_DEVICE()
+            Dim フラッシュメモリ As String() = GBA_FLASH_DEVICE()
             DUMP_TEXT = "FLASH " & フラッシュメモリ(2) & " 1Mbit ($20000)"
         End If
 
@@ -612,24 +601,24 @@ Public Class Form1
             LIST_MSG("セーブデータ：読込中(1回目)") : Application.DoEvents()
             ' The SRAM read passes 10, 15 and the SRAM write passes 4, 14 as trailing arguments.
             ' Keep each pair with its own call.
-            Call GBA_SRAM_READ8000(0, (DUMP_SIZE), 10, 15)
+            Call GBA_SRAM_READ8000(0, DUMP_SIZE, 10, 15)
             TEMP_CRC = CRC計算(ReadData, 0, ReadData.Length - 1)
             LIST_MSG("セーブデータ：読込中(2回目)") : Application.DoEvents()
-            Call GBA_SRAM_READ8000(0, (DUMP_SIZE), 10, 15)
+            Call GBA_SRAM_READ8000(0, DUMP_SIZE, 10, 15)
             TEMP_CRC2 = CRC計算(ReadData, 0, ReadData.Length - 1)
         ElseIf ComboBox_RAM_SIZE_TYPE.SelectedIndex = 4 Then
             LIST_MSG("セーブデータ：読込中(1回目)") : Application.DoEvents()
-            Call GBA_FLASH512_READ8000(0, (DUMP_SIZE))
+            Call GBA_FLASH512_READ8000(0, DUMP_SIZE)
             TEMP_CRC = CRC計算(ReadData, 0, ReadData.Length - 1)
             LIST_MSG("セーブデータ：読込中(2回目)") : Application.DoEvents()
-            Call GBA_FLASH512_READ8000(0, (DUMP_SIZE))
+            Call GBA_FLASH512_READ8000(0, DUMP_SIZE)
             TEMP_CRC2 = CRC計算(ReadData, 0, ReadData.Length - 1)
         ElseIf ComboBox_RAM_SIZE_TYPE.SelectedIndex = 5 Then
             LIST_MSG("セーブデータ：読込中(1回目)") : Application.DoEvents()
-            Call GBA_FLASH1M_READ8000(0, (DUMP_SIZE))
+            Call GBA_FLASH1M_READ8000(0, DUMP_SIZE)
             TEMP_CRC = CRC計算(ReadData, 0, ReadData.Length - 1)
             LIST_MSG("セーブデータ：読込中(2回目)") : Application.DoEvents()
-            Call GBA_FLASH1M_READ8000(0, (DUMP_SIZE))
+            Call GBA_FLASH1M_READ8000(0, DUMP_SIZE)
             TEMP_CRC2 = CRC計算(ReadData, 0, ReadData.Length - 1)
         End If
 
@@ -654,7 +643,7 @@ Public Class Form1
         LIST_MSG("セーブデータ：読込完了") : LIST_COLOR(Drawing.Color.Blue) : LIST_MSG("")
 
         If CheckBox_RAM_保存.Checked = True Then
-            Dim ANSWER = 6 'はい
+            Dim ANSWER = vbYes 'はい
             If 判定 Then
                 ANSWER = MsgBox("CRC32不一致です。" & vbCrLf & "保存しますか？", vbYesNo + vbCritical, "CRC32不一致")
             End If
@@ -718,15 +707,11 @@ Public Class Form1
             End If
         ElseIf ComboBox_RAM_SIZE_TYPE.SelectedIndex = 4 Then
             DUMP_SIZE = &H10000 '書込サイズ
-            Dim フラッシュメモリ As String()
-            ReDim フラッシュメモリ(2)
-            フラッシュメモリ = GBA_FLASH_DEVICE()
+            Dim フラッシュメモリ As String() = GBA_FLASH_DEVICE()
             DUMP_TEXT = "FLASH " & フラッシュメモリ(2) & " 512Kbit ($10000)"
         ElseIf ComboBox_RAM_SIZE_TYPE.SelectedIndex = 5 Then
             DUMP_SIZE = &H20000 '書込サイズ
-            Dim フラッシュメモリ As String()
-            ReDim フラッシュメモリ(2)
-            フラッシュメモリ = GBA_FLASH_DEVICE()
+            Dim フラッシュメモリ As String() = GBA_FLASH_DEVICE()
             DUMP_TEXT = "FLASH " & フラッシュメモリ(2) & " 1Mbit ($20000)"
         End If
 
@@ -778,17 +763,17 @@ Public Class Form1
             ' WriteData.
             GBA_EEP_READ2(DUMP_SIZE, "セーブデータ：書込確認中1/2", "セーブデータ：書込確認中2/2")
         ElseIf ComboBox_RAM_SIZE_TYPE.SelectedIndex = 3 Then
-            Call GBA_SRAM書込み256(0, (DUMP_SIZE), 4, 14)
+            Call GBA_SRAM書込み256(0, DUMP_SIZE, 4, 14)
             LIST_MSG("セーブデータ：書込確認中") : Application.DoEvents()
-            Call GBA_SRAM_READ8000(0, (DUMP_SIZE), 10, 15)
+            Call GBA_SRAM_READ8000(0, DUMP_SIZE, 10, 15)
         ElseIf ComboBox_RAM_SIZE_TYPE.SelectedIndex = 4 Then
-            Call GBA_FLASH512書込み128(0, (DUMP_SIZE))
+            Call GBA_FLASH512書込み128(0, DUMP_SIZE)
             LIST_MSG("セーブデータ：書込確認中") : Application.DoEvents()
-            Call GBA_FLASH512_READ8000(0, (DUMP_SIZE))
+            Call GBA_FLASH512_READ8000(0, DUMP_SIZE)
         ElseIf ComboBox_RAM_SIZE_TYPE.SelectedIndex = 5 Then
-            Call GBA_FLASH1M書込み128(0, (DUMP_SIZE))
+            Call GBA_FLASH1M書込み128(0, DUMP_SIZE)
             LIST_MSG("セーブデータ：書込確認中") : Application.DoEvents()
-            Call GBA_FLASH1M_READ8000(0, (DUMP_SIZE))
+            Call GBA_FLASH1M_READ8000(0, DUMP_SIZE)
         End If
 
         Dim TEMP_CRC2 As String = CRC計算(ReadData, 0, ReadData.Length - 1)

@@ -66,9 +66,7 @@ Public Class ROM読込
             ' Cuts or zero-pads the loaded data to exactly SIZE bytes, so the checksum and the
             ' write cover the same length.
             ReDim Preserve WriteData(SIZE - 1)
-            Dim CRC As String
-            CRC = CRC計算(WriteData, 0, WriteData.Length - 1)
-            Label_RAM_W_CRC.Text = CRC
+            Label_RAM_W_CRC.Text = CRC計算(WriteData, 0, WriteData.Length - 1)
             LIST_MSG("セーブデータ：書込開始")
 
             GBA_SRAM書込み256(ADDR, SIZE, CNT1, CNT2)
@@ -116,15 +114,12 @@ Public Class ROM読込
 
     Public Sub READ_1BYTE(ByVal ADDR As Integer, ByVal CNT1 As Integer, ByVal CNT2 As Integer)
         Dim CMDBuf(64) As Byte
-        Dim PIO As Integer
 
         ' ReadData is always 256 bytes here, whatever size was entered, so the checksum taken
         ' after this call covers 256 bytes.
         ReDim ReadData(255)
 
-        PIO = &HFE
-
-        カメレオン入出力ポート設定(PIO)
+        カメレオン入出力ポート設定(&HFE)
         カメレオン制御ポート設定(CNT1)
 
         ' Only the first 12 of the 65 buffer bytes are filled, matching the count passed to the
