@@ -54,7 +54,7 @@ Public Class セーブ試験
             F.Button_GBA_セーブ書込.PerformClick()
         End Using
         Dim 期待 As Byte() = 書込.Concat(Enumerable.Repeat(CByte(&HFF), Math.Max(0, SIZE - 長さ))).Take(SIZE).ToArray
-        Assert.Equal(期待, File.ReadAllBytes(Path.ChangeExtension(Environment.GetEnvironmentVariable("CUSB_CART"), ".sav")))
+        Assert.Equal(期待, File.ReadAllBytes(SAVファイル()))
         Assert.Equal(CRC計算(期待, 0, SIZE - 1), F.Label_RAM_W_CRC.Text)
         Assert.Contains("セーブデータ：書込状況 [書込OK CRC32一致]", ログ(F))
     End Sub
@@ -98,7 +98,7 @@ Public Class セーブ試験
         Dim 変更 As Boolean = False
         AddHandler F.ProgressBar1.Invalidated, Sub()
                                                    If Not 変更 AndAlso ログ(F).Last = "セーブデータ：読込中(1回目)" AndAlso F.ProgressBar1.Value = &H8000 Then
-                                                       File.WriteAllBytes(Path.ChangeExtension(Environment.GetEnvironmentVariable("CUSB_CART"), ".sav"), データ(&H8000, 4))
+                                                       File.WriteAllBytes(SAVファイル(), データ(&H8000, 4))
                                                        変更 = True
                                                    End If
                                                End Sub
@@ -113,7 +113,7 @@ Public Class セーブ試験
         Dim F As Form1 = 接続(ROMイメージ("SAMPLE FL512"), データ(&H10000, 3))
         F.デバッグ_フラッシュデバイス読込.PerformClick()
         Assert.Equal({"メーカーID : 32", "デバイスID : 1B", "デバイス名 : Panasonic MN63F805MNP", ""}, ログ(F).Skip(ログ(F).Count - 4))
-        File.WriteAllBytes(Path.ChangeExtension(Environment.GetEnvironmentVariable("CUSB_CART"), ".sav"), データ(&H8000, 3))
+        File.WriteAllBytes(SAVファイル(), データ(&H8000, 3))
         F.デバッグ_フラッシュデバイス読込.PerformClick()
         Assert.Equal({"メーカーID : 03", "デバイスID : 0A", "デバイス名 : 不明", ""}, ログ(F).Skip(ログ(F).Count - 4))
     End Sub
@@ -131,7 +131,7 @@ Public Class セーブ試験
         Assert.Equal(CRC計算(ReadData, 0, &HFF), 窓.Label_FL_CRC.Text)
         窓.Close()
         F.デバッグ_フラッシュイレース.PerformClick()
-        Assert.All(File.ReadAllBytes(Path.ChangeExtension(Environment.GetEnvironmentVariable("CUSB_CART"), ".sav")), Sub(B) Assert.Equal(&HFF, B))
+        Assert.All(File.ReadAllBytes(SAVファイル()), Sub(B) Assert.Equal(&HFF, B))
     End Sub
 
     <Fact>
@@ -149,7 +149,7 @@ Public Class セーブ試験
         窓.TextBox_SRAM_ADDR.Text = "1FF"
         窓.Button_SRAM読込.PerformClick()
         窓.Close()
-        Assert.Equal(書込, File.ReadAllBytes(Path.ChangeExtension(Environment.GetEnvironmentVariable("CUSB_CART"), ".sav")).Skip(&H100).Take(&H100))
+        Assert.Equal(書込, File.ReadAllBytes(SAVファイル()).Skip(&H100).Take(&H100))
         Assert.Contains("ADDR:1FF " & Hex(書込(&HFF)), ログ(F))
     End Sub
 End Class

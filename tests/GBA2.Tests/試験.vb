@@ -38,6 +38,11 @@ Module 試験
         Environment.SetEnvironmentVariable("CUSB_CART", CART)
         Return CART
     End Function
+
+    'スロットのカートリッジのセーブメモリ
+    Function SAVファイル() As String
+        Return Path.ChangeExtension(Environment.GetEnvironmentVariable("CUSB_CART"), ".sav")
+    End Function
 #End Region
 
 #Region "起動"
